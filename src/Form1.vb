@@ -282,6 +282,11 @@ Public Class Form1
                 CountCom1 = 0
                 CountCom2 = 0
                 CountCom = 0
+                SerialPort1.BaudRate = ComBaudRate '' open with the saved settings, the integers are the enum values
+                SerialPort1.DataBits = ComDataBits
+                SerialPort1.StopBits = ComStopBits
+                SerialPort1.Parity = ComParity
+                SerialPort1.Handshake = ComFlow
                 SerialPort1.Open()
 
                 ButtonStart.Text = "Disconnect"

@@ -22,7 +22,7 @@ Namespace Global.System.Management
             For Each path As String In IO.Directory.GetFileSystemEntries(".", "COM*")
                 Dim name As String = IO.Path.GetFileName(path)
                 Dim n As Integer = readlink(path, buf, New IntPtr(buf.Length)).ToInt32()
-                If n > 0 AndAlso IsNumeric(Mid(name, 4)) Then
+                If n > 0 AndAlso IO.File.Exists(path) AndAlso IsNumeric(Mid(name, 4)) Then
                     Dim device As New ManagementObject
                     device.Properties("Name") = Text.Encoding.UTF8.GetString(buf, 0, n) & " (" & name & ")"
                     device.Properties("Status") = "OK"

@@ -4,7 +4,6 @@ Imports SerialToXPort.My
 Module BridgeTests
 
     Public Sub TestStartAppliesSavedSettings()
-        MySettings.Default.NeedUpgrade = False
         MySettings.Default.SerialCom = 2
         MySettings.Default.IPaddress = "127.0.0.1,127.0.0.2"
         MySettings.Default.IPindex = 1

@@ -13,6 +13,7 @@ Module Runner
         For Each t As Type In GetType(Runner).Assembly.GetTypes()
             For Each m As MethodInfo In t.GetMethods(BindingFlags.Public Or BindingFlags.Static)
                 If Not m.Name.StartsWith("Test") Then Continue For
+                CleanUp()
                 Try
                     m.Invoke(Nothing, Nothing)
                     passed += 1
@@ -21,9 +22,9 @@ Module Runner
                     failed += 1
                     Console.WriteLine("FAIL " & m.Name & ": " & ex.InnerException.ToString())
                 End Try
-                CleanUp()
             Next
         Next
+        CleanUp()
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Return If(failed = 0, 0, 1)
     End Function
@@ -36,7 +37,11 @@ Module Runner
             If Not p.HasExited Then p.Kill()
         Next
         Started.Clear()
+        For Each link As String In Directory.GetFiles(".", "COM*")
+            File.Delete(link)
+        Next
         MySettings.Default.Reset()
+        MySettings.Default.NeedUpgrade = False '' as after the first run
     End Sub
 
     ' Shows a fresh Form1 the way My.Application does.
