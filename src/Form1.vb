@@ -168,8 +168,8 @@ Public Class Form1
             ' time.
             Dim textfile As String = Now.Year & "-" & Format(Now.Month, "00") & "-" & Format(Now.Day, "00") &
                 "_" & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
-            Dim LogFile As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XPortToSerial_Log " & textfile & ".rtf"
-            LogFile = LogFile.Replace("/", "-")
+            Dim LogFile As String = "XPortToSerial_Log " & textfile & ".rtf"
+            LogFile = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\" & LogFile.Replace("/", "-")
             ' The log goes to My Documents, not SaveDir, and is written as RTF so the colours are
             ' kept.
             File.WriteAllText(LogFile, RichTextBoxCmds.Rtf)
