@@ -112,8 +112,6 @@ Module Runner
     ' end, open.
     Function SerialDevice(name As String) As SerialPort
         Dim peer As String = Path.GetFullPath(name & "-device")
-        File.Delete(name)
-        File.Delete(peer)
         Run("serial-device.sh", name & " pty,raw,echo=0,link=" & peer)
         Check(WaitFor(Function() File.Exists(name) And File.Exists(peer)), "the serial stand-in started")
         Dim device As New SerialPort(peer)
