@@ -67,9 +67,9 @@ Public Class Form1
     Dim comPortTimeout As Integer = 3000
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' DataReceived runs on a serial-port worker thread and writes to RichTextBoxCmds. This
-        ' turns off the cross-thread check that would otherwise raise an exception on those
-        ' writes.
+        ' DataReceived is raised on a serial-port worker thread, but it hands itself to the UI
+        ' thread before it touches RichTextBoxCmds, so the cross-thread check being off here
+        ' lets no control be written from two threads.
         CheckForIllegalCrossThreadCalls = False
         LabelStatus.Text = ""
         If My.Settings.NeedUpgrade Then ' check if settings needs to be upgraded
@@ -454,14 +454,19 @@ Public Class Form1
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         ''reads serial data and sends to XPort
 
+        If InvokeRequired Then '' raised on a worker thread: run on the UI thread, which also writes the log
+            BeginInvoke(New System.IO.Ports.SerialDataReceivedEventHandler(AddressOf SerialPort1_DataReceived), sender, e)
+            Exit Sub
+        End If
+
         If SerialPort1.IsOpen And SocketIsOpen Then
 
             Try
                 Dim comData As String = ""
 
                 comData = SerialPort1.ReadExisting()  '' read data from serial port
-                ' This is appended on the serial thread and cleared on the UI thread by
-                ' ButtonInBuf and TimerInDataReset.
+                ' This is appended here on the UI thread and cleared there by ButtonInBuf and
+                ' TimerInDataReset.
                 IndataAll = IndataAll & comData '' for debug 
                 CountCom1 += 1 '' data counters
                 CountCom += comData.Length

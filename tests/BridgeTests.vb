@@ -59,9 +59,12 @@ Module BridgeTests
         Dim f As Form1 = Start()
         Dim device As SerialPort = Nothing, xport As TcpClient = Nothing
         Bridge(f, device, xport)
+        Dim writers As New HashSet(Of Integer)
+        AddHandler f.RichTextBoxCmds.TextChanged, Sub() writers.Add(Threading.Thread.CurrentThread.ManagedThreadId)
         FromDevice(f, device, "$$$ABC")
         Check(FromXPort(xport, 3) = "ABC", "ABC at the XPort")
         Check(f.RichTextBoxCmds.Text.Contains("ComPort < $$$") And f.RichTextBoxCmds.Text.Contains("ComPort < ABC"), "both logged")
+        Check(writers.SetEquals({Threading.Thread.CurrentThread.ManagedThreadId}), "the log written by the UI thread alone")
         FromDevice(f, device, "$$$")
         FromDevice(f, device, "x$$$")
         Check(FromXPort(xport, 4) = "x$$$", "a bare $$$ forwards nothing, a later one is kept")

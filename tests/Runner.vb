@@ -141,13 +141,16 @@ Module Runner
     End Sub
 
     ' Text arrives at the serial port; Mono never raises DataReceived, so it is raised as the
-    ' driver would.
+    ' driver would, on a worker thread, and the UI thread runs until the port has been read.
     Sub FromDevice(f As Form1, device As SerialPort, text As String)
         device.Write(text)
         Check(WaitFor(Function() f.SerialPort1.BytesToRead >= text.Length), "the port received " & text)
         Dim e As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), BindingFlags.Instance Or BindingFlags.NonPublic,
                                                    Nothing, {SerialData.Chars}, Nothing)
-        Raise(f.SerialPort1, "OnDataReceived", e)
+        Dim driver As New Thread(Sub() Raise(f.SerialPort1, "OnDataReceived", e))
+        driver.Start()
+        driver.Join()
+        Check(WaitFor(Function() f.SerialPort1.BytesToRead = 0), "the port was read")
     End Sub
 
     Function FromXPort(xport As TcpClient, count As Integer) As String
