@@ -253,7 +253,7 @@ Public Class Form1
                 i = InStr(theDescription, "(COM")
                 If devices.GetPropertyValue("Status") <> "OK" Then i = 0
                 If i > 0 Then
-                    ind2 = InStr(theDescription, ")")
+                    ind2 = InStr(i, theDescription, ")")
                     PortList.Add(Mid(theDescription, i + 1, ind2 - i - 1) & "     " & Mid(theDescription, 1, i - 2))
                 End If
             Next

@@ -5,10 +5,13 @@ Module FormsTests
 
     Public Sub TestListComsShowsThePortsAndDoubleClickSelects()
         SerialDevice("COM7")
+        File.WriteAllText("Serial (USB)", "")
+        Run("ln", "-s ""Serial (USB)"" COM8").WaitForExit() '' a device name with ")" before its "(COM8)"
         Dim f As Form1 = Start()
         f.ButtonGetCom.PerformClick()
         Dim ports As Form_Ports = MyProject.Forms.Form_Ports
-        Check(ports.Visible And ports.ListBox1.Items.Count = 1 AndAlso ports.ListBox1.Items(0).StartsWith("COM7     /dev/pts/"), "COM7 listed with its device")
+        Check(ports.Visible And ports.ListBox1.Items.Count = 2 AndAlso ports.ListBox1.Items(0).StartsWith("COM7     /dev/pts/"), "COM7 listed with its device")
+        Check(ports.ListBox1.Items(1) = "COM8     Serial (USB)", "COM8 listed with its name")
         ports.ListBox1.SelectedIndex = 0
         Raise(ports.ListBox1, "OnDoubleClick", EventArgs.Empty)
         Check(f.ComboBoxCom.Text = "COM7", "COM7 selected")
