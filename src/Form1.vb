@@ -209,6 +209,7 @@ Public Class Form1
                 TimerXPortReceive.Enabled = True   ''connected so start Xport receive
 
             Catch ex As Exception
+                tcpClient.Close() '' release the socket of the failed connect
                 TimeStamp()
                 RichTextBoxCmds.SelectionColor = ExcpColor
                 RichTextBoxCmds.SelectedText = NL & Stamp & "XPort device " & XPortIpAddress & ":" & XPortIpPort &
@@ -262,7 +263,10 @@ Public Class Form1
             For i = 0 To PortList.Count - 1
                 Form_Ports.ListBox1.Items.Add(PortList(i))
             Next
-        Catch
+        Catch ex As Exception
+            TimeStamp()
+            RichTextBoxCmds.SelectionColor = ExcpColor
+            RichTextBoxCmds.SelectedText = NL & Stamp & "List COMs Error " & ex.Message
         End Try
 
         Form_Ports.Show()
