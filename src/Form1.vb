@@ -64,7 +64,7 @@ Public Class Form1
     Dim NumBytesRead As Integer = 0
     Dim XPortIpAddress As String
     Dim XPortIpPort As Integer
-    Dim comPortTimeout As Integer = 3000
+    Dim XPortTimeout As Integer = 3000
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' DataReceived is raised on a serial-port worker thread, but it hands itself to the UI
@@ -198,7 +198,7 @@ Public Class Form1
                 networkStream = tcpClient.GetStream() ''' set network stream
                 ' The timeout is set on the client's socket, so it applies to reads through the
                 ' stream obtained above.
-                tcpClient.ReceiveTimeout = comPortTimeout
+                tcpClient.ReceiveTimeout = XPortTimeout
 
                 ' SocketIsOpen turns True only after Connect and GetStream succeed. On failure it
                 ' stays False and the button keeps its "Connect" text.
