@@ -431,8 +431,7 @@ Public Class Form1
             ' exit.
             SaveDir = IO.Path.GetDirectoryName(saveFilename) '' save last used directory
             File.WriteAllText(saveFilename, RichTextBoxCmds.Rtf)
-            Dim Msg As String = "Saved - "
-            LabelStatus.Text = Msg & saveFilename    ''display the file save path in status
+            LabelStatus.Text = "Saved - " & saveFilename    ''display the file save path in status
         End If
     End Sub
 
@@ -486,8 +485,7 @@ Public Class Form1
                     End If
                 End If
 
-                Dim comDataBuffer() As Byte = New Byte(500) {}
-                comDataBuffer = System.Text.ASCIIEncoding.ASCII.GetBytes(comData)
+                Dim comDataBuffer() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(comData)
                 ' ASCII gives one byte per character, so comData.Length equals the byte count.
                 ' Non-ASCII characters go out as "?".
                 networkStream.Write(comDataBuffer, 0, comData.Length)
@@ -570,8 +568,7 @@ Public Class Form1
         ' send test data to XPort
         Try
             Dim Test As String = "BEGIN, data sent to XPort, END"
-            Dim comDataBuffer() As Byte = New Byte(500) {}
-            comDataBuffer = System.Text.ASCIIEncoding.ASCII.GetBytes(Test)  '' convert data to byte array 
+            Dim comDataBuffer() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(Test)  '' convert data to byte array 
             ' Test is plain ASCII, so Test.Length matches the byte count.
             networkStream.Write(comDataBuffer, 0, Test.Length)
             TimeStamp()
